@@ -12,6 +12,14 @@ Namespace My
             End Get
         End Property
 
+        'Mono guarda vacíos los valores que siguen siendo los predeterminados: se fijan antes de guardar.
+        Public Overrides Sub Save()
+            For Each valor As Global.System.Configuration.SettingsPropertyValue In Me.PropertyValues
+                valor.PropertyValue = valor.PropertyValue
+            Next
+            MyBase.Save()
+        End Sub
+
         <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("es-ES")> _
         Public Property Cultura() As String
             Get
