@@ -1,13 +1,9 @@
-Imports System.IO
-
 Public Class ArranqueTests
 
     <Fact>
     Public Sub ElHistorialSeCargaSinRepetidos()
-        File.WriteAllLines("Historia.txt", {"http://a.example/", "http://b.example/", "http://a.example/"})
-        Dim f As dalnoNix.Form1 = dalnoNix.My.MyProject.Forms.Form1
-        f.Show()
-        Assert.Equal({"http://a.example/", "http://b.example/"}, f.cbUrl.Items.Cast(Of String)().ToArray())
-        f.Close()
+        Dim f = Abrir("http://a.example/", "http://b.example/", "http://a.example/")
+        Assert.Equal({"http://a.example/", "http://b.example/"}, f.cbUrl.Items.Cast(Of String)())
+        Cerrar(f)
     End Sub
 End Class
