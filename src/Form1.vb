@@ -315,6 +315,10 @@ Public Class Form1
             Handles cbUrl.KeyDown
 
         'Navegar a la página por la dirección Url pasado por parámetro
+        'al pulsar Intro:
+        If e.KeyCode <> Keys.Enter Then
+            Exit Sub
+        End If
         Dim str As String
 
         str = cbUrl.Text

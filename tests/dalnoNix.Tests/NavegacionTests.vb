@@ -26,9 +26,11 @@ Public Class NavegacionTests
     End Sub
 
     <Fact>
-    Public Sub UnaTeclaEnLaBarraNavegaYWwwLlevaHttp()
+    Public Sub IntroEnLaBarraNavegaOtraTeclaNoYWwwLlevaHttp()
         Dim f = Abrir()
         f.cbUrl.Text = "www.pagina.example"
+        Disparar(f.cbUrl, "OnKeyDown", New KeyEventArgs(Keys.A))
+        Assert.Equal("", f.lbOn.Text)
         Disparar(f.cbUrl, "OnKeyDown", New KeyEventArgs(Keys.Enter))
         Esperar(Function() f.lbOn.Text = "")
         Assert.Equal("http://www.pagina.example/", f.cbUrl.Text)
