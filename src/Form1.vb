@@ -383,6 +383,13 @@ Public Class Form1
         Application.Exit()
     End Sub
 
+    Private Sub AbrirArchivoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AbrirArchivoToolStripMenuItem.Click
+        'Mostrar en el navegador el archivo elegido:
+        If dlgFile.ShowDialog() = DialogResult.OK Then
+            Navegar(dlgFile.FileName)
+        End If
+    End Sub
+
     Private Sub AcercaDeToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AcercaDeToolStripMenuItem1.Click
         Try
 
