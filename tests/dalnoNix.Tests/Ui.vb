@@ -45,17 +45,22 @@ Public Module Ui
 
     Public Respondido As Form
 
-    ''' <summary>Clicks the button with that caption in the next modal window, and keeps the window in Respondido.</summary>
-    Public Sub ResponderDialogo(ByVal boton As String)
+    ''' <summary>Runs an action on the next modal window (a dialog or a message box) once it shows, and keeps the window in Respondido.</summary>
+    Public Sub AlMostrarse(ByVal accion As Action(Of Form))
         Dim reloj As New Timer With {.Interval = 100}
         AddHandler reloj.Tick, Sub()
                                    For Each ventana In Application.OpenForms.Cast(Of Form)().Where(Function(v) v.Modal AndAlso v.Visible).ToArray()
                                        reloj.Stop()
                                        Respondido = ventana
-                                       Botones(ventana).First(Function(b) b.Text.Replace("&", "") = boton).PerformClick()
+                                       accion(ventana)
+                                       Exit For
                                    Next
                                End Sub
         reloj.Start()
+    End Sub
+
+    Public Sub ResponderDialogo(ByVal boton As String)
+        AlMostrarse(Sub(v) Botones(v).First(Function(b) b.Text.Replace("&", "") = boton).PerformClick())
     End Sub
 
     Private Function Botones(ByVal c As Control) As IEnumerable(Of Button)
@@ -64,14 +69,29 @@ Public Module Ui
 
     ''' <summary>
     ''' Runs steps as a start of the program of its own: in a new application domain, with fresh
-    ''' shared fields, whose Application.Exit does not end the other tests' windows.
+    ''' shared fields, whose Application.Exit does not end the other tests' windows. The web
+    ''' server's address is in the domain's data "Servidor".
     ''' </summary>
-    Public Sub EnOtroInicio(ByVal pasos As CrossAppDomainDelegate)
+    Public Sub EnOtroInicio(ByVal pasos As Action)
         Dim dominio = AppDomain.CreateDomain("inicio", Nothing, AppDomain.CurrentDomain.SetupInformation)
+        dominio.SetData("Servidor", Servidor)
         Try
-            dominio.DoCallBack(pasos)
+            CType(dominio.CreateInstanceAndUnwrap(GetType(Inicio).Assembly.FullName, GetType(Inicio).FullName), Inicio).Correr(pasos)
         Finally
             AppDomain.Unload(dominio)
         End Try
     End Sub
+
+    ''' <summary>Runs the steps inside the other domain; a failure comes back as its text, since xunit's exceptions don't cross domains.</summary>
+    Public Class Inicio
+        Inherits MarshalByRefObject
+
+        Public Sub Correr(ByVal pasos As Action)
+            Try
+                pasos()
+            Catch ex As Exception
+                Throw New Exception(ex.ToString())
+            End Try
+        End Sub
+    End Class
 End Module
