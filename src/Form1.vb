@@ -109,11 +109,14 @@ Public Class Form1
         System.Threading.Thread.CurrentThread.CurrentUICulture = New CultureInfo(lengua)
 
         'Quitar todos los componentes del formulario principal:
+        Dim historial(Form1.cbUrl.Items.Count - 1) As Object
+        Form1.cbUrl.Items.CopyTo(historial, 0)
         Form1.Controls.Clear()
 
         ' Rebuilds every control. Assigning the WithEvents fields re-attaches the Handles clauses,
-        ' and the new cbUrl starts with no items.
+        ' and the history list is carried over to the new cbUrl.
         Form1.InitializeComponent()
+        Form1.cbUrl.Items.AddRange(historial)
 
 
         ' Bounds are restored after InitializeComponent so the resource values don't override

@@ -41,7 +41,7 @@ Public Class ConfiguracionTests
     Private Shared Sub ElegirIngles()
         Dim servidor = CStr(AppDomain.CurrentDomain.GetData("Servidor"))
         dalnoNix.My.MySettings.Default.Ventana = "full_no"
-        Dim f = Abrir()
+        Dim f = Abrir(servidor & "/antes")
         Ir(f, servidor & "/idioma")
         f.Bounds = New Drawing.Rectangle(40, 50, 640, 480)
         AlMostrarse(Sub(v) CType(v, dalnoNix.Dialog1).cbIdiomas.SelectedIndex = 1)
@@ -52,6 +52,7 @@ Public Class ConfiguracionTests
         Assert.Equal({"&File", "Back", "Address:"}, {f.ArchivoToolStripMenuItem1.Text, f.btBack.Text, f.lbUrl.Text})
         Assert.Equal(New Drawing.Rectangle(40, 50, 640, 480), f.Bounds)
         Esperar(Function() f.cbUrl.Text = servidor & "/idioma")
+        Assert.Equal({servidor & "/antes", servidor & "/idioma"}, f.cbUrl.Items.Cast(Of String)())
         f.cbUrl.Text = servidor & "/otra"
         f.btGo.PerformClick()
         Assert.Equal("Browsing...", f.lbOn.Text)
