@@ -144,8 +144,9 @@ Public Class Form1
         End If
 
         'Desde la barra de direcciones, se debe saber si la cadena empieza 
-        'por el texto http:// o por el texto www. Sino se comprueba, salir.
+        'por el texto http://, https:// o www. Sino se comprueba, salir.
         If (Not cbUrl.Text.StartsWith("http://") And _
+            Not cbUrl.Text.StartsWith("https://") And _
             Not cbUrl.Text.StartsWith("www.")) Then
 
             Exit Sub
@@ -191,8 +192,9 @@ Public Class Form1
         End If
 
         'Desde la barra de direcciones, se debe saber si la cadena empieza 
-        'por el texto http:// o por el texto www. Sino se comprueba, salir.
+        'por el texto http://, https:// o www. Sino se comprueba, salir.
         If (Not cbUrl.Text.StartsWith("http://") And _
+            Not cbUrl.Text.StartsWith("https://") And _
             Not cbUrl.Text.StartsWith("www.")) Then
 
             Exit Sub
@@ -337,8 +339,9 @@ Public Class Form1
         End If
 
         'Desde la barra de direcciones, se debe saber si la cadena empieza 
-        'por el texto http:// o por el texto www. Sino se comprueba, salir.
+        'por el texto http://, https:// o www. Sino se comprueba, salir.
         If (Not str.StartsWith("http://") And _
+           Not str.StartsWith("https://") And _
            Not str.StartsWith("www.")) Then
 
             Exit Sub

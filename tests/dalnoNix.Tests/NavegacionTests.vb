@@ -22,6 +22,10 @@ Public Class NavegacionTests
         Assert.Equal(Servidor & "/a", f.cbUrl.Text)
         Ir(f, Servidor & "/a")
         Assert.Equal({Servidor & "/a"}, f.cbUrl.Items.Cast(Of String)())
+        f.cbUrl.Text = "https://seguro.example/"
+        f.btGo.PerformClick()
+        Assert.Equal("Leyendo...", f.lbOn.Text)
+        Esperar(Function() f.lbOn.Text = "")
         Cerrar(f)
     End Sub
 
