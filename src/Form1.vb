@@ -62,7 +62,7 @@ Public Class Form1
             Dim I As Integer = 0
             Do
                 strLine = sr.ReadLine()							'Leer el archivo.
-                I = cbUrl.FindString(strLine)
+                I = cbUrl.FindStringExact(strLine)
                 If Not strLine Is Nothing Then					'Consultar la cadena.
                     If I = -1 Then
                         cbUrl.Items.Add(strLine)				'Añadir el Url si no existe.
@@ -231,6 +231,7 @@ Public Class Form1
     Private Sub wbHtml_Navigating(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatingEventArgs) Handles wbHtml.Navigating
 
         'Cambiar el logo
+        If pictLogo.Image IsNot Nothing Then pictLogo.Image.Dispose()
         pictLogo.Image = System.Drawing.Image.FromFile("Resources/Mundo_rojo.png")
         ' lengua needs at least two characters or Substring throws. Any prefix other than "en"
         ' shows the Spanish text.
@@ -244,6 +245,7 @@ Public Class Form1
         End Select
     End Sub
     Private Sub wbHtml_Navigated(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatedEventArgs) Handles wbHtml.Navigated
+        If pictLogo.Image IsNot Nothing Then pictLogo.Image.Dispose()
         pictLogo.Image = System.Drawing.Image.FromFile("Resources/Mundo_rojo.png")
 
 
@@ -261,6 +263,7 @@ Public Class Form1
     ''' list.
     ''' </summary>
     Private Sub wbHtml_DocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles wbHtml.DocumentCompleted
+        If pictLogo.Image IsNot Nothing Then pictLogo.Image.Dispose()
         pictLogo.Image = System.Drawing.Image.FromFile("Resources/Mundo_azul.png")
         lbOn.Text = ""
         cbUrl.Text = Me.wbHtml.Url.ToString
@@ -269,13 +272,12 @@ Public Class Form1
 
             'Capturar si después de navegar la dirección Url existe en la lista del 
             'combo box.
-            I = cbUrl.FindString(cbUrl.Text)
+            I = cbUrl.FindStringExact(cbUrl.Text)
 
             'Agregar el Url introducido si es la primera vez visitado
             'y si la visita no apunta a una primera página visitada en blanco.
             If I = -1 And (Not wbHtml.Document.Url.ToString.Equals("about:blank")) Then
-                ' Same prefix match as when loading, so a URL is skipped when an existing item
-                ' starts with it.
+                ' Same whole-text match as when loading.
                 cbUrl.Items.Add(cbUrl.Text)
             End If
         Catch ex As System.Exception
