@@ -15,7 +15,11 @@ Public Class Motor
     Inherits System.Runtime.Remoting.Proxies.ProxyAttribute
 
     Public Overrides Function CreateInstance(ByVal serverType As Type) As MarshalByRefObject
-        Return CType(New Intermediario(serverType, New Navegador()).GetTransparentProxy(), MarshalByRefObject)
+        Dim proxy As New Intermediario(serverType, New Navegador())
+        'Mono calls a context-bound proxy's members straight on its (absent) object when the caller's
+        'context is the proxy's, as on the finalizer thread at exit; a context of its own avoids that.
+        GetType(System.Runtime.Remoting.Proxies.RealProxy).GetField("_targetContext", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(proxy, New System.Runtime.Remoting.Contexts.Context())
+        Return CType(proxy.GetTransparentProxy(), MarshalByRefObject)
     End Function
 End Class
 
