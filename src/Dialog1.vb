@@ -35,7 +35,7 @@ Public Class Dialog1
     ''' Both radio buttons share this handler, so it also runs for the one being unchecked. The
     ''' setting is written at once, which means Cancel does not undo it.
     ''' </summary>
-    Private Sub rbFull_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbFullno.CheckedChanged, rbFull.CheckedChanged
+    Private Sub rbFull_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbFullno.CheckedChanged, rbFull.CheckedChanged
         Try
             If rbFull.Checked = True Then
                 My.Settings.Ventana = "full"

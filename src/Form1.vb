@@ -82,7 +82,7 @@ Public Class Form1
     ''' ResizeEnd also fires after a move, so the position is kept too. These values are persisted
     ''' only by My.Settings.Save.
     ''' </summary>
-    Private Sub Form1_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ResizeEnd
+    Private Sub Form1_ResizeEnd(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ResizeEnd
         My.Settings.Altura = Me.Height
         My.Settings.Anchura = Me.Width
         My.Settings.Izquierda = Me.Left
