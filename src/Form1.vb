@@ -219,8 +219,8 @@ Public Class Form1
 
     Private Sub wbHtml_DocumentTitleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles wbHtml.DocumentTitleChanged
         'Capturar el título del documento
-        If Not String.IsNullOrEmpty(wbHtml.DocumentTitle.ToString) Then
-            Me.Text = Me.wbHtml.DocumentTitle.ToString
+        If Not String.IsNullOrEmpty(wbHtml.DocumentTitle) Then
+            Me.Text = Me.wbHtml.DocumentTitle
         End If
     End Sub
 
